@@ -1,0 +1,290 @@
+Imports System.IO
+Imports Microsoft.Win32
+Imports DevComponents.DotNetBar
+Imports System.Runtime.InteropServices
+Imports System.ServiceProcess
+Imports System.Runtime.InteropServices.Marshal
+Imports System.Security.Cryptography
+Imports ServiceControllerExtended
+Imports EmbeddedAssemblies
+
+Namespace RepairCenter
+Partial Public Class frmSystemRepair
+    Inherits System.Windows.Forms.Form
+
+#Region "FIX"
+
+    ''' <summary>
+    ''' Each step has its own Try, so one failure does not stop the next. Only the low-space check
+    ''' ends the method early, before any service is started or RebuildWmi runs.
+    ''' </summary>
+    Private Sub RunFinalCleanup(sender As System.Object, e As System.EventArgs) Handles btnFixSystemRestore.Click
+        Try
+            ObjfrmMain.LabelItem1.Text = CStr("Enabling system restore settings...")
+            Application.DoEvents()
+            Dim regkey As RegistryKey
+            ' OpenSubKey returns Nothing when the key is missing, so DeleteValue then throws and
+            ' the catch swallows it. Passing False to DeleteValue means an absent value does not
+            ' throw.
+            regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\SystemRestore", True)
+            regkey.DeleteValue("DisableSR", False)
+        Catch ex As Exception
+
+        End Try
+
+        Try
+            ObjfrmMain.LabelItem1.Text = CStr("Detecting required free space for creating a restore point...")
+            Application.DoEvents()
+            Dim drives As System.IO.DriveInfo() = System.IO.DriveInfo.GetDrives()
+            For Each d As IO.DriveInfo In drives
+                ' The limit is 800 * 1024 * 1024 = 838,860,800 bytes (800 MiB), which fits in
+                ' Integer. The drive is matched by its name containing the system drive, for
+                ' example "C:\" contains "c:".
+                If d.DriveType = IO.DriveType.Fixed = True AndAlso d.Name.ToLower.Contains(System.Environment.ExpandEnvironmentVariables("%SYSTEMDRIVE%").ToLower) = True AndAlso d.TotalFreeSpace <= 800 * 1024 * 1024 Then
+                    MessageBox.Show(CStr("Not enough free space to create a restore point."), AppMeta.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    Exit Sub
+                End If
+            Next
+        Catch ex As Exception
+
+        End Try
+
+        ObjfrmMain.LabelItem1.Text = CStr("Enable and start required services...")
+        Application.DoEvents()
+        Try
+            ' The startup type is assigned in the initializer, before Start is called. If the
+            ' service is not Running within 10 seconds, WaitForStatus throws and the catch moves
+            ' on.
+            Dim svcVSS As New ServiceControllerEx(CStr("VSS")) With {.StartupType = "automatic"}
+            svcVSS.Start()
+            svcVSS.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
+        Catch ex As Exception
+
+        End Try
+        Try
+            Dim svcSystemEve As New ServiceControllerEx(CStr("SENS")) With {.StartupType = "automatic"}
+            svcSystemEve.Start()
+            svcSystemEve.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
+        Catch ex As Exception
+
+        End Try
+        Try
+            Dim svcLog As New ServiceControllerEx(CStr("EventLog")) With {.StartupType = "automatic"}
+            svcLog.Start()
+            svcLog.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
+        Catch ex As Exception
+
+        End Try
+
+        ObjfrmMain.LabelItem1.Text = EmbeddedStrings.ReadString(16818)
+        Application.DoEvents()
+        ' Called directly rather than through a click, so sender and e are Nothing.
+        RebuildWmi(Nothing, Nothing)
+    End Sub
+
+    Private Sub RepairWindowsUpdate(sender As System.Object, e As System.EventArgs) Handles btnFixWindowsUpdate.Click
+        Me.Cursor = Cursors.WaitCursor
+        ' The maximum of 4 matches the four increments below, one per phase, so Value ends at 4.
+        ObjfrmMain.ProgressBarItem1.Maximum = 4
+        ObjfrmMain.ProgressBarItem1.Value = 0
+        ObjfrmMain.ProgressBarItem1.Visible = True
+        ' DoEvents runs while this handler still holds the UI thread, so the button is disabled to
+        ' stop a second click from starting the repair again.
+        Me.btnFixWindowsUpdate.Enabled = False
+        ObjfrmMain.LabelItem1.Text = CStr("Stopping services...")
+        Application.DoEvents()
+        ObjfrmMain.ProgressBarItem1.Value += 1
+        Application.DoEvents()
+        Try
+            ' Stop throws if the service is already stopped. The catch ignores that, and the other
+            ' two services are still stopped.
+            Dim service As ServiceController = New ServiceControllerEx(CStr("wuauserv"))
+            service.Stop()
+            service.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(10))
+        Catch ex As Exception
+
+        End Try
+        Try
+            Dim service As ServiceController = New ServiceControllerEx(CStr("cryptsvc"))
+            service.Stop()
+            service.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(10))
+        Catch ex As Exception
+
+        End Try
+        Try
+            Dim service As ServiceController = New ServiceControllerEx(CStr("BITS"))
+            service.Stop()
+            service.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(10))
+        Catch ex As Exception
+
+        End Try
+        ' The services are stopped first because folders they hold open make Directory.Delete
+        ' throw. That throw is swallowed, and the folder may be left partly deleted.
+        ObjfrmMain.LabelItem1.Text = CStr("Repairing default folders and files...")
+        Application.DoEvents()
+        ObjfrmMain.ProgressBarItem1.Value += 1
+        Application.DoEvents()
+        Try
+            Directory.Delete(Environment.SystemDirectory & "\catroot2", True)
+        Catch ex As Exception
+
+
+        End Try
+        Try
+            ' This is the parent of the system folder, for example C:\Windows\System32 gives
+            ' C:\Windows\SoftwareDistribution.
+            Directory.Delete(Directory.GetParent(Environment.SystemDirectory).ToString & "\SoftwareDistribution", True)
+        Catch ex As Exception
+
+
+        End Try
+        Try
+            Dim TempPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData).ToString & "\Microsoft\Network\Downloader"
+            ' A missing folder is created, so the folder exists after this step either way.
+            If IO.Directory.Exists(TempPath) = False Then
+                IO.Directory.CreateDirectory(TempPath)
+            Else
+                ' Only top-level files are removed, and subfolders are left alone. Each file has
+                ' its own Try so a locked file does not stop the rest.
+                For Each s As String In Directory.GetFiles(TempPath)
+                    Try
+                        File.Delete(s)
+                    Catch ex As Exception
+
+                    End Try
+                Next
+            End If
+        Catch ex As Exception
+
+        End Try
+        Try
+            Dim TempPath As String = System.Environment.ExpandEnvironmentVariables("%ALLUSERSPROFILE%\Application Data\Microsoft\Network\Downloader")
+            If IO.Directory.Exists(TempPath) = False Then
+                IO.Directory.CreateDirectory(TempPath)
+            Else
+                ' "?" matches exactly one character, so files such as qmgr0.dat and qmgr1.dat
+                ' match.
+                For Each s As String In Directory.GetFiles(TempPath, "qmgr?.dat")
+                    Try
+                        File.Delete(s)
+                    Catch ex As Exception
+
+                    End Try
+                Next
+            End If
+        Catch ex As Exception
+
+        End Try
+
+        ObjfrmMain.LabelItem1.Text = CStr("Resetting permissions...")
+        Application.DoEvents()
+        ObjfrmMain.ProgressBarItem1.Value += 1
+        Application.DoEvents()
+        Try
+            ' Shell does not wait by default, so sc may still be running when the next steps
+            ' begin.
+            Shell("sc sdset bits D:(A;CI;CCLCSWLOCRRC;;;AU)(A;CI;CCDCLCSWRPWPDTLOCRSDRCWDWO;;;BA)(A;CI;CCDCLCSWRPWPDTLOCRSDRCWDWO;;;SY)", vbMinimizedFocus)
+        Catch ex As Exception
+
+        End Try
+        Try
+            Shell("sc sdset wuauserv D:(A;; CCLCSWRPWPDTLOCRRC;;;SY)(A;; CCDCLCSWRPWPDTLOCRSDRCWDWO;;;BA)(A;; CCLCSWLOCRRC;;;AU)", vbMinimizedFocus)
+        Catch ex As Exception
+
+        End Try
+
+        ' The read string is appended directly to the system folder with no separator added.
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(14989))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15006))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15029))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15052))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15077))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15104))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15129))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15156))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15179))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15200))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15223))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15246))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15273))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15298))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15325))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15348))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15371))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15394))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15419))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15442))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15469))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15496))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15517))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15542))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15567))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15588))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15613))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15640))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15665))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15684))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15705))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15726))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15745))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15772))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15797))
+        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15818))
+        Try
+            Shell(EmbeddedStrings.ReadString(15841), vbMinimizedFocus)
+        Catch ex As Exception
+
+        End Try
+
+        ObjfrmMain.LabelItem1.Text = CStr("Enable and start required services...")
+        Application.DoEvents()
+        ObjfrmMain.ProgressBarItem1.Value += 1
+        Application.DoEvents()
+        ' Services are restarted only after the cache and permission steps, in the order listed.
+        Try
+            Dim svcCrypt As New ServiceControllerEx(CStr("cryptsvc")) With {.StartupType = "automatic"}
+            svcCrypt.Start()
+            svcCrypt.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
+        Catch ex As Exception
+
+        End Try
+        Try
+            Dim svcWuauserv As New ServiceControllerEx(CStr("wuauserv")) With {.StartupType = "automatic"}
+            svcWuauserv.Start()
+            svcWuauserv.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
+        Catch ex As Exception
+
+        End Try
+        Try
+            Dim svcPlugplay As New ServiceControllerEx(CStr("Plug and Play")) With {.StartupType = "automatic"}
+            svcPlugplay.Start()
+            svcPlugplay.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
+        Catch ex As Exception
+
+        End Try
+        Try
+            Dim svcBits As New ServiceControllerEx(CStr("BITS")) With {.StartupType = "automatic"}
+            svcBits.Start()
+            svcBits.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
+        Catch ex As Exception
+
+        End Try
+        Try
+            Shell("control update.exe", vbMinimizedFocus)
+        Catch ex As Exception
+
+        End Try
+        Try
+            Shell("control wuaucpl.cpl", vbMinimizedFocus)
+        Catch ex As Exception
+
+        End Try
+        ' Restores the progress bar, button and cursor changed at the start.
+        ObjfrmMain.ProgressBarItem1.Visible = False
+        Me.btnFixWindowsUpdate.Enabled = True
+        ObjfrmMain.LabelItem1.Text = CStr("Stop past updating load")
+        Me.Cursor = Cursors.Default
+    End Sub
+    #End Region
+    End Class
+End Namespace

@@ -1,0 +1,238 @@
+Imports Microsoft.Win32
+Imports DevComponents.DotNetBar
+Imports W7MPCL
+Imports EmbeddedAssemblies
+
+Namespace RepairCenter
+Partial Public Class frmSystemRepair
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Must be assigned before any button here is used, because every handler writes its progress
+    ''' and status text to this form.
+    ''' </summary>
+    Public Shared ObjfrmMain As frmMain
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TabControlPanel4 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents TISysRepair4 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox15 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents btnFixTabs As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox14 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents btiFixProgramAssociated As System.Windows.Forms.Button
+
+    ''' <summary>
+    ''' A failure to start the scan is ignored. The scan runs in its own process and is not waited
+    ''' for.
+    ''' </summary>
+    Private Sub OpenSupportSite(ByVal sender As Object, ByVal e As EventArgs) Handles btnScanSysFiles.Click
+        Try
+            Process.Start("sfc.exe", "/scannow")
+        Catch
+
+        End Try
+    End Sub
+    Private Sub RepairSystemFiles(ByVal Sender As Object, ByVal e As EventArgs) Handles btnRepairSysCom.Click
+        Me.Cursor = Cursors.WaitCursor
+        ObjfrmMain.ProgressBarItem1.Value = 0
+        ObjfrmMain.ProgressBarItem1.Visible = True
+        ' The loop calls DoEvents, so clicks are processed mid-run. Disabling the button stops a
+        ' second run from starting inside the first.
+        btnRepairSysCom.Enabled = False
+        Try
+            Dim Files As String() = System.IO.Directory.GetFiles(Environment.SystemDirectory, "*.exe")
+            ' Skipped files still advance the bar by one, so Value ends exactly at Maximum. With
+            ' no files, Maximum is 0 and the loop never runs.
+            ObjfrmMain.ProgressBarItem1.Maximum = Files.Length
+            For Each SysFile In Files
+                ObjfrmMain.LabelItem1.Text = "Fixing " & IO.Path.GetFileNameWithoutExtension(SysFile) & " control..."
+                Application.DoEvents()
+                ' This file is excluded whatever the check boxes say.
+                If IO.Path.GetFileName(SysFile).ToLower = "werfault.exe" Then GoTo nextFile
+                Try
+                    If chkSkipHiddenFile.Checked Then
+                        If IsHiddenFile(SysFile) = True Then GoTo nextFile
+                    End If
+                    If chkFixMicrosoftSign.Checked Then
+                        If IsMicrosoftSigned(SysFile) = True Then RunFileTool(SysFile)
+                    Else
+                        RunFileTool(SysFile)
+                    End If
+                Catch : End Try
+nextFile:
+                ObjfrmMain.ProgressBarItem1.Value += 1
+                Application.DoEvents()
+            Next
+        Catch ex As Exception
+
+        End Try
+        Me.Cursor = Cursors.Default
+        btnRepairSysCom.Enabled = True
+        ObjfrmMain.ProgressBarItem1.Visible = False
+        ObjfrmMain.LabelItem1.Text = "Repair System Components Successfully."
+    End Sub
+
+    Private Function IsHiddenFile(ByVal FilePath As String) As Boolean
+        ' Flag attributes turn into text such as "Hidden, System", so a substring test catches
+        ' Hidden in any combination.
+        If InStr(IO.File.GetAttributes(FilePath).ToString, "Hidden") > 0 Then
+            Return True
+        Else
+            Return False
+        End If
+    End Function
+
+    Private Function IsMicrosoftSigned(ByVal FilePath As String) As Boolean
+        Try
+            ' Both the version-info company and the signer must match. A missing CompanyName
+            ' throws, which is caught and gives False.
+            If FileVersionInfo.GetVersionInfo(FilePath).CompanyName.ToLower = "microsoft corporation" Then
+                If GetDigitalSigner.GetSigner(FilePath).ToLower.Contains("microsoft") Then
+                    Return True
+                Else
+                    Return False
+                End If
+            End If
+        Catch : End Try
+        Return False
+    End Function
+
+    Private Sub RebuildWmi(ByVal Sender As Object, ByVal e As EventArgs) Handles btnFixWMI.Click
+        Me.Cursor = Cursors.WaitCursor
+        btnFixWMI.Enabled = False
+        ' This single five-second limit is used for both the stop wait and the start wait.
+        Dim TS As TimeSpan = TimeSpan.FromMilliseconds(5000)
+        Dim WMService As New ServiceControllerExtended.ServiceControllerEx("winmgmt")
+        Try
+            ObjfrmMain.LabelItem1.Text = "Stopping ""Windows Management Instrumentation"" Service..."
+            Application.DoEvents()
+            ' Any exception here is swallowed, so deletion goes ahead even if the service is still
+            ' running. Items that are still locked then fail one at a time and are left in place.
+            WMService.Stop()
+            WMService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TS)
+        Catch ex As Exception
+        End Try
+        Try
+            Dim WbemPath As String = Environment.SystemDirectory & "\wbem\repository"
+            Dim objFilesRoot = New IO.DirectoryInfo(WbemPath)
+            Dim FilesAndDirs As IO.FileSystemInfo() = objFilesRoot.GetFileSystemInfos
+            ' Only the contents are removed; the repository folder itself stays.
+            For Each FilesInfo As IO.FileSystemInfo In FilesAndDirs
+                Try
+                    ObjfrmMain.LabelItem1.Text = "Deleting " + FilesInfo.FullName
+                    Application.DoEvents()
+                    If TypeOf FilesInfo Is IO.DirectoryInfo Then
+                        IO.Directory.Delete(FilesInfo.FullName, True)
+                    ElseIf TypeOf FilesInfo Is IO.FileInfo Then
+                        IO.File.Delete(FilesInfo.FullName)
+                    End If
+                    Application.DoEvents()
+                Catch ex As Exception
+                End Try
+            Next
+        Catch ex As Exception
+        End Try
+        ' This pause blocks the UI thread with no DoEvents, so the window does not respond for
+        ' five seconds.
+        System.Threading.Thread.Sleep(5000)
+        Try
+            ObjfrmMain.LabelItem1.Text = "Starting ""Windows Management Instrumentation"" Service..."
+            Application.DoEvents()
+            WMService.Start()
+            WMService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TS)
+        Catch ex As Exception
+        End Try
+        Try
+            ObjfrmMain.LabelItem1.Text = "Repairing WMI repository..."
+            Application.DoEvents()
+            ' Waits at most five seconds for the command, then moves on.
+            Shell("winmgmt.exe /resetrepository", AppWinStyle.Hide, True, 5000)
+        Catch ex As Exception
+        End Try
+        System.Threading.Thread.Sleep(3000)
+        Try
+            DeleteFilesInDirectory(Environment.SystemDirectory & "\wbem")
+            If Detect_x86orx64.Detect_x86x64() = "64bit" Then
+                ' The parent of the system directory is the Windows folder.
+                DeleteFilesInDirectory(IO.Directory.GetParent(Environment.SystemDirectory.ToString).ToString & "\SysWOW64\wbem")   '如果系统是64位,则将windows\sysWOW64文件夹中wbem文件夹的文件也进行注册
+            End If
+        Catch ex As Exception
+        End Try
+        Me.Cursor = Cursors.Default
+        btnFixWMI.Enabled = True
+        ObjfrmMain.LabelItem1.Text = "Fix Windows Management Instrumentation Successfully"
+    End Sub
+
+    ''' <summary>
+    ''' Passes each top-level .exe in Path to RunFileTool. Subfolders are not searched.
+    ''' </summary>
+    Private Sub DeleteFilesInDirectory(ByVal Path As String)
+        Dim sysfiles As String()
+        sysfiles = System.IO.Directory.GetFiles(Path, "*.exe", IO.SearchOption.TopDirectoryOnly)
+        For Each sysfile In sysfiles
+            ObjfrmMain.LabelItem1.Text = "Fixing " & IO.Path.GetFileNameWithoutExtension(sysfile) & " control..."
+            Application.DoEvents()
+            RunFileTool(sysfile)
+        Next
+    End Sub
+
+    Private Sub ResetRegistrySettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FixBagMRUSize.Click
+        Me.Cursor = Cursors.WaitCursor
+        ' Each key is deleted in its own Try, so a missing key does not stop the rest from being
+        ' deleted.
+        Try
+            Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\Shell\BagMRU")
+        Catch : End Try
+        Try
+            Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\Shell\Bags")
+        Catch : End Try
+        Try
+            Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\ShellNoRoam\BagMRU")
+        Catch : End Try
+        Try
+            Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\ShellNoRoam\Bags")
+        Catch : End Try
+        Try
+            Registry.CurrentUser.DeleteSubKeyTree("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\BagMRU")
+        Catch : End Try
+        Try
+            Registry.CurrentUser.DeleteSubKeyTree("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\Bags")
+        Catch : End Try
+        Try
+            Registry.CurrentUser.DeleteSubKeyTree("Software\Classes\Local Settings\Software\Microsoft\Windows\ShellNoRoam\BagMRU")
+        Catch : End Try
+        Try
+            Registry.CurrentUser.DeleteSubKeyTree("Software\Classes\Local Settings\Software\Microsoft\Windows\ShellNoRoam\Bags")
+        Catch : End Try
+        Try
+            ' The result is compared with the exact text "64bit"; any other value takes the
+            ' non-Wow6432Node path.
+            If Detect_x86orx64.Detect_x86x64() = "64bit" Then
+                ' An Integer argument is stored as a DWORD value of 20000.
+                Registry.CurrentUser.CreateSubKey("Software\Classes\Wow6432Node\Local Settings\Software\Microsoft\Windows\Shell").SetValue("BagMRU Size", 20000)
+            Else
+                Registry.CurrentUser.CreateSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell").SetValue("BagMRU Size", 20000)
+            End If
+        Catch : End Try
+        Me.Cursor = Cursors.Default
+        ' The dialog is modal, so the next call runs only after the user presses OK.
+        MessageBox.Show(VarMsgBoxRebootComputer, AppMeta.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ProcessKiller.KillProcessesByName()
+    End Sub
+
+    Private Sub RunFileTool(ByVal FilePath As String)
+        Try
+            ' Waits up to one second per file, on the UI thread, before moving to the next file.
+            Shell("regsvr32.exe /s """ & FilePath & """ /c /i", AppWinStyle.Hide, True, 1000)
+        Catch : End Try
+    End Sub
+End Class
+End Namespace
