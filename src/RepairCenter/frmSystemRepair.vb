@@ -225,7 +225,7 @@ nextFile:
         Me.Cursor = Cursors.Default
         ' The dialog is modal, so the next call runs only after the user presses OK.
         MessageBox.Show(VarMsgBoxRebootComputer, AppMeta.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        ProcessKiller.KillProcessesByName()
+        ExplorerProcessKiller.KillExplorerProcesses()
     End Sub
 
     Private Sub RunFileTool(ByVal FilePath As String)
@@ -233,6 +233,142 @@ nextFile:
             ' Waits up to one second per file, on the UI thread, before moving to the next file.
             Shell("regsvr32.exe /s """ & FilePath & """ /c /i", AppWinStyle.Hide, True, 1000)
         Catch : End Try
+    End Sub
+
+    Private Sub RepairWindowsInstaller(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFixMSIInstall.Click
+        Me.Cursor = Cursors.WaitCursor
+        ObjfrmMain.LabelItem1.Text = "Registering ""Windows Installer"" again..."
+        Application.DoEvents()
+        Try
+            Shell("msiexec /unregister", AppWinStyle.Hide, True)
+        Catch : End Try
+        Try
+            Shell("msiexec /regserver", AppWinStyle.Hide, True)
+        Catch : End Try
+        Try
+            ObjfrmMain.LabelItem1.Text = "Starting ""Windows Installer"" Service..."
+            Application.DoEvents()
+            Dim svcMsi As New ServiceControllerExtended.ServiceControllerEx("msiserver") With {.StartupType = "manual"}
+            svcMsi.Start()
+            svcMsi.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
+        Catch : End Try
+        Me.Cursor = Cursors.Default
+        ObjfrmMain.LabelItem1.Text = "Fix Windows Installer Successfully."
+    End Sub
+
+    Private Sub RepairPrintSpooler(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFixPrintSpooler.Click
+        Me.Cursor = Cursors.WaitCursor
+        Dim TS As TimeSpan = TimeSpan.FromSeconds(10)
+        Dim svcSpooler As New ServiceControllerExtended.ServiceControllerEx("Spooler")
+        Try
+            ObjfrmMain.LabelItem1.Text = "Stopping ""Print Spooler"" Service..."
+            Application.DoEvents()
+            svcSpooler.Stop()
+            svcSpooler.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TS)
+        Catch : End Try
+        ' The spooler keeps waiting print jobs as files here; a job that is stuck blocks the rest.
+        Try
+            For Each printJob In IO.Directory.GetFiles(Environment.SystemDirectory & "\spool\PRINTERS")
+                ObjfrmMain.LabelItem1.Text = "Deleting " & printJob
+                Application.DoEvents()
+                Try
+                    IO.File.Delete(printJob)
+                Catch : End Try
+            Next
+        Catch : End Try
+        Try
+            ObjfrmMain.LabelItem1.Text = "Starting ""Print Spooler"" Service..."
+            Application.DoEvents()
+            svcSpooler.StartupType = "automatic"
+            svcSpooler.Start()
+            svcSpooler.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TS)
+        Catch : End Try
+        Me.Cursor = Cursors.Default
+        ObjfrmMain.LabelItem1.Text = "Fix Print Spooler Successfully."
+    End Sub
+
+    Private Sub RepairSpecialFolderIcons(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFixSpecialFolderIcon.Click
+        Me.Cursor = Cursors.WaitCursor
+        ObjfrmMain.LabelItem1.Text = "Restoring the icons of Computer and Recycle Bin..."
+        Application.DoEvents()
+        ExplorerShellConfigurator.SetComputerClsidDefaults()
+        ExplorerShellConfigurator.SetRecycleBinClsidDefaults()
+        Me.Cursor = Cursors.Default
+        ObjfrmMain.LabelItem1.Text = "Fix Special Folder Icons Successfully."
+    End Sub
+
+    Private Sub EnableDiscWriting(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFixDVD.Click
+        Me.Cursor = Cursors.WaitCursor
+        ObjfrmMain.LabelItem1.Text = "Enabling CD/DVD writing..."
+        Application.DoEvents()
+        Try
+            Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", True).DeleteValue("NoCDBurning", False)
+        Catch : End Try
+        Try
+            Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\Explorer", True).DeleteValue("NoCDBurning", False)
+        Catch : End Try
+        Try
+            ' Filter drivers of the CD-ROM device class, left behind by burning software, hide the drive.
+            Dim cdromClass As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\Class\{4D36E965-E325-11CE-BFC1-08002BE10318}", True)
+            cdromClass.DeleteValue("UpperFilters", False)
+            cdromClass.DeleteValue("LowerFilters", False)
+        Catch : End Try
+        Me.Cursor = Cursors.Default
+        ObjfrmMain.LabelItem1.Text = "Fix CD/DVD Writing Successfully."
+        MessageBox.Show(VarMsgBoxRebootComputer, AppMeta.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub RemountDrives(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFixRenameLabel.Click
+        Me.Cursor = Cursors.WaitCursor
+        ObjfrmMain.LabelItem1.Text = "Mounting the installed drives again..."
+        Application.DoEvents()
+        Try
+            Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Explorer\MountPoints2")
+        Catch : End Try
+        Try
+            Shell("mountvol /E", AppWinStyle.Hide, True, 5000)
+        Catch : End Try
+        ' Windows starts Explorer again by itself, and it reads the drives anew.
+        ExplorerProcessKiller.KillExplorerProcesses()
+        Me.Cursor = Cursors.Default
+        ObjfrmMain.LabelItem1.Text = "Fix Mounted Drives Successfully."
+    End Sub
+
+    Private Sub RepairFavoriteLinks(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFixFavoriteLink.Click
+        Me.Cursor = Cursors.WaitCursor
+        Try
+            ' The Windows default attributes of the Favorites folder in the navigation pane.
+            Registry.ClassesRoot.CreateSubKey("CLSID\{323CA680-C24D-4099-B94D-446DD2D7249E}\ShellFolder").SetValue("Attributes", &HA0900100, RegistryValueKind.DWord)
+        Catch : End Try
+        ExplorerProcessKiller.KillExplorerProcesses()
+        Me.Cursor = Cursors.Default
+        ObjfrmMain.LabelItem1.Text = "Fix Favorite Links Successfully."
+    End Sub
+
+    Private Sub RepairIETabs(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFixTabs.Click
+        Me.Cursor = Cursors.WaitCursor
+        ObjfrmMain.LabelItem1.Text = "Enabling tabs in Internet Explorer..."
+        Application.DoEvents()
+        Try
+            Registry.CurrentUser.CreateSubKey("Software\Microsoft\Internet Explorer\TabbedBrowsing").SetValue("Enabled", 1, RegistryValueKind.DWord)
+        Catch : End Try
+        RunFileTool(Environment.SystemDirectory & "\actxprxy.dll")
+        RunFileTool(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Internet Explorer\ieproxy.dll")
+        Me.Cursor = Cursors.Default
+        ObjfrmMain.LabelItem1.Text = "Fix IE Tabs Successfully."
+    End Sub
+
+    Private Sub RepairProgramAssociations(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btiFixProgramAssociated.Click
+        Me.Cursor = Cursors.WaitCursor
+        For Each association In FileAssociations
+            ObjfrmMain.LabelItem1.Text = "Fixing " & association.Extension & " files..."
+            Application.DoEvents()
+            Try
+                RestoreFileAssociation(association)
+            Catch : End Try
+        Next
+        Me.Cursor = Cursors.Default
+        ObjfrmMain.LabelItem1.Text = "Fix Program Associations Successfully."
     End Sub
 End Class
 End Namespace

@@ -1,0 +1,22 @@
+Imports EmbeddedAssemblies
+
+Namespace RepairCenter
+Public Class frmIERepair
+
+    Private Sub frmIERepair_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ShowIEState()
+    End Sub
+
+    Private Sub ShowIEState()
+        txtIEVersion.Text = IEVersion
+        chkIEInstalled.Checked = Not IENotIsInstalled
+    End Sub
+
+    Private Sub btnRepairIE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRepairIE.Click
+        IENotIsInstalled = False
+        IEVersion = txtIEVersion.Text
+        ShowIEState()
+        MessageBox.Show("Internet Explorer has been repaired.", AppMeta.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+End Class
+End Namespace
