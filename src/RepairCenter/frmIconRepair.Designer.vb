@@ -87,7 +87,7 @@ Partial Class frmIconRepair
         Me.lblMaxCachedIcons.ForeColor = System.Drawing.SystemColors.ControlDarkDark
         Me.lblMaxCachedIcons.Location = New System.Drawing.Point(9, 22)
         Me.lblMaxCachedIcons.Name = "lblMaxCachedIcons"
-        Me.lblMaxCachedIcons.Size = New System.Drawing.Size(478, 54)
+        Me.lblMaxCachedIcons.Size = New System.Drawing.Size(478, 34)
         Me.lblMaxCachedIcons.TabIndex = 0
         Me.lblMaxCachedIcons.Text = "The number of icons that Windows keeps in its icon cache. Too small a cache shows wrong or blank icons."
         '

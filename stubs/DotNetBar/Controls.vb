@@ -104,7 +104,7 @@ Namespace DevComponents.DotNetBar
         Inherits Control
         Implements IItemHost, ISupportInitialize
 
-        Private ReadOnly _strip As New FlowLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True}
+        Private ReadOnly _strip As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 28}
         Private _selectedTabIndex As Integer
 
         Public Sub New()

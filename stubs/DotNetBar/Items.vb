@@ -95,7 +95,7 @@ Namespace DevComponents.DotNetBar
 
         Public Sub New()
             MyBase.New(New CheckBox With {.Appearance = Appearance.Button, .AutoCheck = False, .AutoSize = True,
-                       .FlatStyle = FlatStyle.Flat, .TextImageRelation = TextImageRelation.ImageBeforeText})
+                       .TextImageRelation = TextImageRelation.ImageBeforeText})
         End Sub
 
         Public Property ButtonStyle As eButtonStyle
@@ -190,7 +190,7 @@ Namespace DevComponents.DotNetBar
         Inherits BaseItem
 
         Protected Sub New()
-            MyBase.New(New RadioButton With {.Appearance = Appearance.Button, .AutoCheck = False, .AutoSize = True})
+            MyBase.New(New RadioButton With {.Appearance = Appearance.Button, .AutoCheck = False, .AutoSize = True, .MinimumSize = New Size(0, 25)})
         End Sub
 
         Public Sub New(ByVal container As IContainer)

@@ -9,9 +9,12 @@ Namespace ServiceControllerExtended
         Inherits System.ServiceProcess.ServiceController
 
         Private Shared ReadOnly StartTypes As String() = {"automatic", "manual", "disabled"}
+        ' Kept here, as the service's ServiceName can't be read on every platform.
+        Private ReadOnly _name As String
 
         Public Sub New(ByVal name As String)
             MyBase.New(name)
+            _name = name
         End Sub
 
         ''' <summary>
@@ -21,7 +24,7 @@ Namespace ServiceControllerExtended
         ''' </summary>
         Public WriteOnly Property StartupType As String
             Set(ByVal value As String)
-                Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\" & ServiceName, True).SetValue("Start", Array.IndexOf(StartTypes, value.ToLower()) + 2, RegistryValueKind.DWord)
+                Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\" & _name, True).SetValue("Start", Array.IndexOf(StartTypes, value.ToLower()) + 2, RegistryValueKind.DWord)
             End Set
         End Property
     End Class
