@@ -32,6 +32,15 @@ Friend Module Host
     End Function
 
     ''' <summary>
+    ''' A process listed under name: a copy of sleep, as the process list names a program after its file.
+    ''' </summary>
+    Friend Function StartProcessNamed(ByVal name As String) As Process
+        Dim file = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName, name)
+        IO.File.Copy("/bin/sleep", file)
+        Return Process.Start(file, "60")
+    End Function
+
+    ''' <summary>
     ''' frmMain as the program builds it once the start checks have passed: its constructor would
     ''' run the registration check, which refuses here, so the form is made without it and then
     ''' given what InitializeMainForm does after the checks.
