@@ -104,3 +104,22 @@ Friend Module Host
         Return messages
     End Function
 End Module
+
+''' <summary>
+''' Tests that start from the main window, opened behind the start checks on a freshly seeded
+''' Windows stand-in.
+''' </summary>
+Public MustInherit Class MainWindowTest
+    Implements IDisposable
+
+    Protected ReadOnly main As frmMain
+
+    Protected Sub New()
+        ResetWindows()
+        main = OpenMainWindow()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        main.Dispose()
+    End Sub
+End Class

@@ -1,18 +1,7 @@
 Imports DevComponents.DotNetBar
 
 Public Class MainWindowTests
-    Implements IDisposable
-
-    Private ReadOnly main As frmMain
-
-    Public Sub New()
-        ResetWindows()
-        main = OpenMainWindow()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        main.Dispose()
-    End Sub
+    Inherits MainWindowTest
 
     <Fact>
     Public Sub OpensSystemRepairAtStart()

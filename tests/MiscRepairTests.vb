@@ -1,19 +1,12 @@
 Public Class MiscRepairTests
-    Implements IDisposable
+    Inherits MainWindowTest
 
     Private Const Done As String = "การทำงานเสร็จสิ้น."
-    Private ReadOnly main As frmMain
     Private ReadOnly screen As frmMiscRepair
 
     Public Sub New()
-        ResetWindows()
-        main = OpenMainWindow()
         main.BIMiscRepair.RaiseClick()
         screen = Child(Of frmMiscRepair)(main)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        main.Dispose()
     End Sub
 
     <Fact>

@@ -1,20 +1,10 @@
 Imports W7MPCL
 
 Public Class ScreenTests
-    Implements IDisposable
+    Inherits MainWindowTest
 
     Private Const Explorer As String = "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer"
     Private Const Done As String = "The checked items have been repaired."
-    Private ReadOnly main As frmMain
-
-    Public Sub New()
-        ResetWindows()
-        main = OpenMainWindow()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        main.Dispose()
-    End Sub
 
     Private Function LockSystem() As (Key As String, Name As String)()
         Dim locks = {("Software\Microsoft\Windows\CurrentVersion\Policies\System", "DisableRegistryTools"),

@@ -1,21 +1,10 @@
 Imports W7MPCL
 
 Public Class SystemRepairTests
-    Implements IDisposable
+    Inherits MainWindowTest
 
     Private Const Services As String = "SYSTEM\CurrentControlSet\Services\"
-    Private ReadOnly main As frmMain
-    Private ReadOnly screen As frmSystemRepair
-
-    Public Sub New()
-        ResetWindows()
-        main = OpenMainWindow()
-        screen = Child(Of frmSystemRepair)(main)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        main.Dispose()
-    End Sub
+    Private ReadOnly screen As frmSystemRepair = Child(Of frmSystemRepair)(main)
 
     Private Shared Function StartType(ByVal service As String) As Object
         Return Registry.LocalMachine.OpenSubKey(Services & service).GetValue("Start")
