@@ -37,7 +37,9 @@ Friend Module Host
     Friend Function StartProcessNamed(ByVal name As String) As Process
         Dim file = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName, name)
         IO.File.Copy("/bin/sleep", file)
-        Return Process.Start(file, "60")
+        Dim started = Process.Start(file, "60")
+        Threading.SpinWait.SpinUntil(Function() Process.GetProcessesByName(name).Any(Function(listed) listed.Id = started.Id), 5000)
+        Return started
     End Function
 
     ''' <summary>

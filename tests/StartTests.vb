@@ -13,20 +13,26 @@ Public Class StartTests
 
     <Fact>
     Public Sub APlainStartShowsTheRegistrationPromptAndEndsWhenItIsClosed()
+        ' Mono writes registry changes to disk a moment later; the program must find the seeded version.
+        Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion").Flush()
         Dim start As New ProcessStartInfo("mono", "App.exe") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
         Using app = Process.Start(start)
-            Dim prompt As String = Nothing
-            For attempt = 1 To 100
-                prompt = Xdotool("search --onlyvisible --pid " & app.Id & " --name ""Register Repair Center""")
-                If prompt IsNot Nothing OrElse app.HasExited Then Exit For
-                Threading.Thread.Sleep(200)
-            Next
-            Assert.NotNull(prompt)
-            For attempt = 1 To 10
-                Xdotool("windowfocus --sync " & prompt & " key Escape")
-                If app.WaitForExit(1000) Then Exit For
-            Next
-            Assert.True(app.HasExited)
+            Try
+                Dim prompt As String = Nothing
+                For attempt = 1 To 100
+                    prompt = Xdotool("search --onlyvisible --pid " & app.Id & " --name ""Register Repair Center""")
+                    If prompt IsNot Nothing OrElse app.HasExited Then Exit For
+                    Threading.Thread.Sleep(200)
+                Next
+                Assert.NotNull(prompt)
+                For attempt = 1 To 10
+                    Xdotool("windowfocus --sync " & prompt & " key Escape")
+                    If app.WaitForExit(1000) Then Exit For
+                Next
+                Assert.True(app.HasExited)
+            Finally
+                If Not app.HasExited Then app.Kill()
+            End Try
         End Using
     End Sub
 
