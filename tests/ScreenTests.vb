@@ -86,8 +86,10 @@ Public Class ScreenTests
         Assert.Equal({("Repair Center", VarMsgBoxRebootComputer)}, Answer(Sub() Click(screen.btnMaxCachedIcons)))
         Assert.Equal(8192, Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer").GetValue("Max Cached Icons"))
 
-        Assert.Single(Answer(Sub() Click(screen.btnRepairIcoFile)))
+        Registry.ClassesRoot.DeleteSubKeyTree("icofile")
+        Assert.Equal({("Repair Center", "Icon files have been repaired.")}, Answer(Sub() Click(screen.btnRepairIcoFile)))
         Assert.Equal("icofile", Registry.ClassesRoot.OpenSubKey(".ico").GetValue(""))
+        Assert.Equal("open", Registry.ClassesRoot.OpenSubKey("icofile\Shell").GetValue(""))
     End Sub
 
     <Fact>

@@ -201,7 +201,7 @@ namespace IconCacheTools
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Folder\\shell\\explore").SetValue("ProgrammaticAccessOnly", "");
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Folder\\shell\\explore\\command").SetValue("DelegateExecute", "{11dbb47c-a525-400b-9e80-a54615a090c0}");
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Folder\\shell\\open").SetValue("MultiSelectModel", "Document");
-            Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Folder\\shell\\open\\command").SetValue("", "%SystemRoot%\\Explorer.exe");
+            Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Folder\\shell\\open\\command").SetValue("", "%SystemRoot%\\Explorer.exe", Microsoft.Win32.RegistryValueKind.ExpandString);
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Folder\\shell\\open\\command").SetValue("DelegateExecute", "{11dbb47c-a525-400b-9e80-a54615a090c0}");
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Folder\\shell\\opennewprocess").SetValue("ExplorerHost", "{ceff45ee-c862-41de-aee2-a022c81eda92}");
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Folder\\shell\\opennewprocess").SetValue("Extended", "");
@@ -332,7 +332,7 @@ namespace IconCacheTools
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Drive\\shell\\unlock-bde\\command").SetValue("", "%SystemRoot%\\System32\\BdeUnlockWizard.exe %1", Microsoft.Win32.RegistryValueKind.ExpandString);
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Drive\\shellex\\ContextMenuHandlers\\{59099400-57FF-11CE-BD94-0020AF85B590}");
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Drive\\shellex\\ContextMenuHandlers\\{596AB062-B4D2-4215-9F74-E9109B0A8153}");
-            Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Drive\\shellex\\ContextMenuHandlers\\{D6791A63-E7E2-4fee-BF52-5DED8E86E9B8}").SetValue("{D6791A63-E7E2-4fee-BF52-5DED8E86E9B8}", "Portable Devices Menu");
+            Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Drive\\shellex\\ContextMenuHandlers\\{D6791A63-E7E2-4fee-BF52-5DED8E86E9B8}").SetValue("", "Portable Devices Menu");
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Drive\\shellex\\ContextMenuHandlers\\{fbeb8a05-beee-4442-804e-409d6c4515e9}");
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Drive\\shellex\\ContextMenuHandlers\\EnhancedStorageShell").SetValue("", "{2854F705-3548-414C-A113-93E27C808C85}");
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("Drive\\shellex\\ContextMenuHandlers\\Sharing").SetValue("", "{f81e9010-6ea4-11ce-a7ff-00aa003ca9f6}");
@@ -367,8 +367,8 @@ namespace IconCacheTools
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("AllFilesystemObjects\\shellex\\ContextMenuHandlers\\Send To").SetValue("", "{7BA4C740-9E81-11CF-99D3-00AA004AE837}");
             // /s suppresses regsvr32's message boxes, so a registration failure is not shown. /i
             // makes regsvr32 call the DLL's DllInstall entry point. Process.Start returns at once
-            // without waiting for the exit code.
-            Process.Start("regsvr32", "/s /i shdoc401.dll");
+            // without waiting for the exit code; the returned Process is disposed at once.
+            using (Process.Start("regsvr32", "/s /i shdoc401.dll")) { }
                 return;
             }
             catch(System.Exception e)
@@ -627,7 +627,7 @@ namespace IconCacheTools
             // CommandStateHandler decides whether the empty verb is enabled, for example when the
             // bin already has no items. DelegateExecute on the command subkey performs the action.
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(name + "\\shell\\empty").SetValue("CommandStateHandler", "{c9298eef-69dd-4cdd-b153-bdbc38486781}");
-            Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(name + "\\shell\\empty").SetValue("Описание", "@shell32.dll,-31332");
+            Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(name + "\\shell\\empty").SetValue("Description", "@shell32.dll,-31332");
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(name + "\\shell\\empty").SetValue("Icon", "shell32.dll,-254");
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(name + "\\shell\\empty").SetValue("MUIVerb", "@shell32.dll,-10564");
             Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(name + "\\shell\\empty\\command").SetValue("DelegateExecute", "{48527bb3-e8de-450b-8910-8c4099cb8624}");

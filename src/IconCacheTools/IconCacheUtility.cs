@@ -18,12 +18,14 @@ namespace IconCacheTools
             get
             {
                 // When the value is absent, 0x800 (2048) is returned.
-                return Conversions.ToInteger(Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer").GetValue("Max Cached Icons", 0x800));
+                using (RegistryKey key = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer"))
+                    return Conversions.ToInteger(key.GetValue("Max Cached Icons", 0x800));
             }
             set
             {
                 // The key is opened writable, which needs rights on HKEY_LOCAL_MACHINE.
-                Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer", true).SetValue("Max Cached Icons", value);
+                using (RegistryKey key = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer", true))
+                    key.SetValue("Max Cached Icons", value);
             }
         }
 
@@ -31,17 +33,17 @@ namespace IconCacheTools
         {
             try
             {
-                // An exception from any step stops the steps after it, and the catch drops it
-                // without a message.
-                Registry.ClassesRoot.OpenSubKey(".ico", true).SetValue("", "icofile");
-                Registry.ClassesRoot.OpenSubKey("icofile", true).SetValue("", "Icon");
-                Registry.ClassesRoot.OpenSubKey(@"icofile\DefaultIcon", true).SetValue("", "%1");
-                Registry.ClassesRoot.OpenSubKey(@"icofile\Shell", true).SetValue("", "open");
+                // A missing key is created. An exception from any step stops the steps after it
+                // and goes on to the caller.
+                using (RegistryKey key = Registry.ClassesRoot.CreateSubKey(".ico")) key.SetValue("", "icofile");
+                using (RegistryKey key = Registry.ClassesRoot.CreateSubKey("icofile")) key.SetValue("", "Icon");
+                using (RegistryKey key = Registry.ClassesRoot.CreateSubKey(@"icofile\DefaultIcon")) key.SetValue("", "%1");
+                using (RegistryKey key = Registry.ClassesRoot.CreateSubKey(@"icofile\Shell")) key.SetValue("", "open");
             }
             catch (Exception exception1)
             {
                 ProjectData.SetProjectError(exception1);
-                ProjectData.ClearProjectError();
+                throw;
             }
         }
 

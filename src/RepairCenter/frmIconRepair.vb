@@ -28,7 +28,12 @@ Public Class frmIconRepair
     End Sub
 
     Private Sub btnRepairIcoFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRepairIcoFile.Click
-        IconCacheUtility.RegisterIcoFileType()
+        Try
+            IconCacheUtility.RegisterIcoFileType()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, AppMeta.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
         MessageBox.Show("Icon files have been repaired.", AppMeta.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 End Class
