@@ -94,8 +94,7 @@ Public Class ScreenTests
 
     <Fact>
     Public Sub IERepairMarksIEInstalledAndWritesTheVersionBack()
-        Dim internetExplorer = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Internet Explorer", True)
-        internetExplorer.SetValue("Version", "0.0")
+        Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Internet Explorer", True).SetValue("Version", "0.0")
         Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Active Setup\Installed Components\{89820200-ECBD-11cf-8B85-00AA005B4383}", True).SetValue("IsInstalled", 0)
         main.BIIERepair.RaiseClick()
         Dim screen = Child(Of frmIERepair)(main)
@@ -106,6 +105,19 @@ Public Class ScreenTests
         Assert.Single(Answer(Sub() Click(screen.btnRepairIE)))
         Assert.True(screen.chkIEInstalled.Checked)
         Assert.Equal(1, Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Active Setup\Installed Components\{89820200-ECBD-11cf-8B85-00AA005B4383}").GetValue("IsInstalled"))
+        Dim internetExplorer = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Internet Explorer")
         Assert.Equal({"8.0.7601.17514", "8.0.7601.17514"}, {internetExplorer.GetValue("Version"), internetExplorer.GetValue("W2kVersion")})
+    End Sub
+
+    <Fact>
+    Public Sub IERepairCountsAMissingComponentKeyAsNotInstalledAndWritesIt()
+        Const Component As String = "SOFTWARE\Microsoft\Active Setup\Installed Components\{89820200-ECBD-11cf-8B85-00AA005B4383}"
+        Registry.LocalMachine.DeleteSubKeyTree(Component)
+        main.BIIERepair.RaiseClick()
+        Dim screen = Child(Of frmIERepair)(main)
+        Assert.False(screen.chkIEInstalled.Checked)
+        Answer(Sub() Click(screen.btnRepairIE))
+        Assert.True(screen.chkIEInstalled.Checked)
+        Assert.Equal(1, Registry.LocalMachine.OpenSubKey(Component).GetValue("IsInstalled"))
     End Sub
 End Class

@@ -80,7 +80,7 @@ Public Class SystemRepairTests
         Assert.Equal({2, 2, 2}, {StartType("CryptSvc"), StartType("wuauserv"), StartType("BITS")})
         Dim log = StandinLog("control wuaucpl.cpl")
         Assert.Contains("sc sdset bits D:(A;CI;CCLCSWLOCRRC;;;AU)", log)
-        Assert.Contains("sc sdset wuauserv", log)
+        Assert.Contains("sc sdset wuauserv D:(A;;CCLCSWRPWPDTLOCRRC;;;SY)(A;;CCDCLCSWRPWPDTLOCRSDRCWDWO;;;BA)(A;;CCLCSWLOCRRC;;;AU)" & vbLf, log)
         Assert.Contains("control update.exe", log)
         Assert.Contains("control wuaucpl.cpl", log)
         Assert.True(screen.btnFixWindowsUpdate.Enabled)

@@ -56,14 +56,14 @@ Public Class WinAppsTests
         Assert.Contains("get-AppXPackage | foreach", StandinLog("powershell.exe"))
         screen.cbOnlyBuiltInApps.Checked = True
         Click(screen.btnXRegAllWinApps)
-        Assert.Contains("where {$_.publisher -like ""*Microsoft*""}", StandinLog("-like"))
+        Assert.Contains("get-AppXPackage -user $env:USERNAME |  where {$_.publisher -like ""*Microsoft*""}", StandinLog("-like"))
     End Sub
 
     <Fact>
     Public Sub StartTroubleshooterWritesTheTroubleshooterToTheTempFolder()
         Dim troubleshooter = KnownFolder.Folder_UserTemp & "\Windows8System-Check.exe"
         IO.File.Delete(troubleshooter)
-        Click(Open("en-US").btnXStartTroubleshooter)
+        Answer(Sub() Click(Open("en-US").btnXStartTroubleshooter))
         Assert.Equal(My.Resources.startmenu, IO.File.ReadAllBytes(troubleshooter))
     End Sub
 End Class

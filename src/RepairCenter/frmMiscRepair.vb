@@ -49,11 +49,12 @@ Public Class frmMiscRepair
         Dim ApplicationFolder As String = Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData).ToString & "\Microsoft\Media Player"
         Try
             ' Deletes the whole Media Player folder recursively, not a single file. If this
-            ' throws, the sleep and the re-creation are skipped too.
+            ' throws, the sleep and the re-creation are skipped too, and the error is shown.
             IO.Directory.Delete(ApplicationFolder, True)
             Threading.Thread.Sleep(3000)
             If Not IO.Directory.Exists(ApplicationFolder) Then IO.Directory.CreateDirectory(ApplicationFolder)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, EmbeddedAssemblies.AppMeta.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         'Start wmpnetwk Service
@@ -138,6 +139,7 @@ Public Class frmMiscRepair
             Dim oRegUndefined As RegistryKey = Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Hardware Profiles\Current\System\CurrentControlSet\Control\MediaResources\msacm")
             ' Replaces any existing value with this whole comma-separated list.
             oRegUndefined.SetValue("drivers", "msacm.imaadpcm,msacm.msadpcm,msacm.msg711,msacm.msgsm610")
+            oRegUndefined.Close()
         Catch ex As Exception
         End Try
 
@@ -183,15 +185,19 @@ Public Class frmMiscRepair
         Application.DoEvents()
         'fix
         Try
-            Dim poRun As New Process()
-            ' CreateNoWindow takes effect only with UseShellExecute off.
-            poRun.StartInfo.UseShellExecute = False
-            poRun.StartInfo.CreateNoWindow = True
-            poRun.StartInfo.FileName = Environment.SystemDirectory & "\attrib.exe"
-            ' -H -S -A clear hidden, system and archive; /S recurses.
-            poRun.StartInfo.Arguments = Me.TBFixFolderFileAttribute.Text & " -H -S -A /S"
-            poRun.Start()
-            poRun.WaitForExit()
+            Using poRun As New Process()
+                ' CreateNoWindow takes effect only with UseShellExecute off.
+                poRun.StartInfo.UseShellExecute = False
+                poRun.StartInfo.CreateNoWindow = True
+                poRun.StartInfo.FileName = Environment.SystemDirectory & "\attrib.exe"
+                ' -H -S -A clear hidden, system and archive; /S recurses. The folder is quoted so a
+                ' path with spaces stays one argument; a closing backslash is doubled so that it does
+                ' not escape the quote.
+                Dim stFolder As String = Me.TBFixFolderFileAttribute.Text
+                poRun.StartInfo.Arguments = """" & stFolder & If(stFolder.EndsWith("\"), "\", "") & """ -H -S -A /S"
+                poRun.Start()
+                poRun.WaitForExit()
+            End Using
         Catch ex As Exception
         End Try
 

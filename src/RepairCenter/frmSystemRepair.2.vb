@@ -22,12 +22,12 @@ Partial Public Class frmSystemRepair
         Try
             ObjfrmMain.LabelItem1.Text = CStr("Enabling system restore settings...")
             Application.DoEvents()
-            Dim regkey As RegistryKey
             ' OpenSubKey returns Nothing when the key is missing, so DeleteValue then throws and
             ' the catch swallows it. Passing False to DeleteValue means an absent value does not
             ' throw.
-            regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\SystemRestore", True)
-            regkey.DeleteValue("DisableSR", False)
+            Using regkey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\SystemRestore", True)
+                regkey.DeleteValue("DisableSR", False)
+            End Using
         Catch ex As Exception
 
         End Try
@@ -188,7 +188,7 @@ Partial Public Class frmSystemRepair
 
         End Try
         Try
-            Shell("sc sdset wuauserv D:(A;; CCLCSWRPWPDTLOCRRC;;;SY)(A;; CCDCLCSWRPWPDTLOCRSDRCWDWO;;;BA)(A;; CCLCSWLOCRRC;;;AU)", vbMinimizedFocus)
+            Shell("sc sdset wuauserv D:(A;;CCLCSWRPWPDTLOCRRC;;;SY)(A;;CCDCLCSWRPWPDTLOCRSDRCWDWO;;;BA)(A;;CCLCSWLOCRRC;;;AU)", vbMinimizedFocus)
         Catch ex As Exception
 
         End Try

@@ -150,6 +150,7 @@ nextFile:
             WMService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TS)
         Catch ex As Exception
         End Try
+        WMService.Dispose()
         Try
             ObjfrmMain.LabelItem1.Text = "Repairing WMI repository..."
             Application.DoEvents()
@@ -217,9 +218,13 @@ nextFile:
             ' non-Wow6432Node path.
             If Detect_x86orx64.Detect_x86x64() = "64bit" Then
                 ' An Integer argument is stored as a DWORD value of 20000.
-                Registry.CurrentUser.CreateSubKey("Software\Classes\Wow6432Node\Local Settings\Software\Microsoft\Windows\Shell").SetValue("BagMRU Size", 20000)
+                Using shellKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Classes\Wow6432Node\Local Settings\Software\Microsoft\Windows\Shell")
+                    shellKey.SetValue("BagMRU Size", 20000)
+                End Using
             Else
-                Registry.CurrentUser.CreateSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell").SetValue("BagMRU Size", 20000)
+                Using shellKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell")
+                    shellKey.SetValue("BagMRU Size", 20000)
+                End Using
             End If
         Catch : End Try
         Me.Cursor = Cursors.Default

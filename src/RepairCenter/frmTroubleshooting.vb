@@ -16,12 +16,13 @@ Public Class frmTroubleshooting
     ''' </summary>
     Private Sub RunComponent(ByVal ExecuteFile As String, ByVal Arg As String)
         Try
-            Dim objProcess As New Process()
-            objProcess.StartInfo.FileName = ExecuteFile
-            objProcess.StartInfo.Arguments = Arg
-            ' Start is the only call that talks to the OS, so launch failures are raised here and
-            ' reach the Catch below.
-            objProcess.Start()
+            Using objProcess As New Process()
+                objProcess.StartInfo.FileName = ExecuteFile
+                objProcess.StartInfo.Arguments = Arg
+                ' Start is the only call that talks to the OS, so launch failures are raised here and
+                ' reach the Catch below.
+                objProcess.Start()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

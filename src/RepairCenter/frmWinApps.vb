@@ -62,7 +62,7 @@ Public Class frmWinApps
         Else
             ' Built-in apps are picked by a publisher containing "Microsoft"; PowerShell's -like
             ' compares case-insensitively.
-            listScriptCmd.Add("get-AppXPackage -user |  where {$_.publisher -like ""*Microsoft*""} | foreach {Add-AppxPackage -register ""$($_.InstallLocation)\AppxManifest.xml"" -DisableDevelopmentMode}")
+            listScriptCmd.Add("get-AppXPackage -user $env:USERNAME |  where {$_.publisher -like ""*Microsoft*""} | foreach {Add-AppxPackage -register ""$($_.InstallLocation)\AppxManifest.xml"" -DisableDevelopmentMode}")
         End If
 
         ExcutePowershellScript.StartScript(Me, listScriptCmd, False)
@@ -71,7 +71,7 @@ Public Class frmWinApps
     Private Sub btnXStartTroubleshooter_Click(sender As Object, e As EventArgs) Handles btnXStartTroubleshooter.Click
         Try
             ' Each click overwrites the same file in the user temp folder; any exception from
-            ' writing or launching ends the handler without a message.
+            ' writing or launching ends the handler with its message.
             Dim tempURL = KnownFolder.Folder_UserTemp & "\Windows8System-Check.exe"
             IO.File.WriteAllBytes(tempURL, My.Resources.startmenu)
             ' Spins until the written file is visible, pumping UI messages so the form keeps
@@ -83,6 +83,7 @@ Public Class frmWinApps
             sp.StartInfo.FileName = tempURL
             sp.Start()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
