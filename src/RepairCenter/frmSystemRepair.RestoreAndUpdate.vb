@@ -18,9 +18,9 @@ Partial Public Class frmSystemRepair
     ''' Each step has its own Try, so one failure does not stop the next. Only the low-space check
     ''' ends the method early, before any service is started or RebuildWmi runs.
     ''' </summary>
-    Private Sub RunFinalCleanup(sender As System.Object, e As System.EventArgs) Handles btnFixSystemRestore.Click
+    Private Sub RepairSystemRestore(sender As System.Object, e As System.EventArgs) Handles btnFixSystemRestore.Click
         Try
-            ObjfrmMain.LabelItem1.Text = CStr("Enabling system restore settings...")
+            ObjfrmMain.LabelItem1.Text = "Enabling system restore settings..."
             Application.DoEvents()
             ' OpenSubKey returns Nothing when the key is missing, so DeleteValue then throws and
             ' the catch swallows it. Passing False to DeleteValue means an absent value does not
@@ -33,15 +33,15 @@ Partial Public Class frmSystemRepair
         End Try
 
         Try
-            ObjfrmMain.LabelItem1.Text = CStr("Detecting required free space for creating a restore point...")
+            ObjfrmMain.LabelItem1.Text = "Detecting required free space for creating a restore point..."
             Application.DoEvents()
             Dim drives As System.IO.DriveInfo() = System.IO.DriveInfo.GetDrives()
             For Each d As IO.DriveInfo In drives
                 ' The limit is 800 * 1024 * 1024 = 838,860,800 bytes (800 MiB), which fits in
                 ' Integer. The drive is matched by its name containing the system drive, for
                 ' example "C:\" contains "c:".
-                If d.DriveType = IO.DriveType.Fixed = True AndAlso d.Name.ToLower.Contains(System.Environment.ExpandEnvironmentVariables("%SYSTEMDRIVE%").ToLower) = True AndAlso d.TotalFreeSpace <= 800 * 1024 * 1024 Then
-                    MessageBox.Show(CStr("Not enough free space to create a restore point."), AppMeta.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                If d.DriveType = IO.DriveType.Fixed AndAlso d.Name.ToLower.Contains(System.Environment.ExpandEnvironmentVariables("%SYSTEMDRIVE%").ToLower) AndAlso d.TotalFreeSpace <= 800 * 1024 * 1024 Then
+                    MessageBox.Show("Not enough free space to create a restore point.", AppMeta.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Sub
                 End If
             Next
@@ -49,27 +49,27 @@ Partial Public Class frmSystemRepair
 
         End Try
 
-        ObjfrmMain.LabelItem1.Text = CStr("Enable and start required services...")
+        ObjfrmMain.LabelItem1.Text = "Enable and start required services..."
         Application.DoEvents()
         Try
             ' The startup type is assigned in the initializer, before Start is called. If the
             ' service is not Running within 10 seconds, WaitForStatus throws and the catch moves
             ' on.
-            Dim svcVSS As New ServiceControllerEx(CStr("VSS")) With {.StartupType = "automatic"}
+            Dim svcVSS As New ServiceControllerEx("VSS") With {.StartupType = "automatic"}
             svcVSS.Start()
             svcVSS.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
         Catch ex As Exception
 
         End Try
         Try
-            Dim svcSystemEve As New ServiceControllerEx(CStr("SENS")) With {.StartupType = "automatic"}
+            Dim svcSystemEve As New ServiceControllerEx("SENS") With {.StartupType = "automatic"}
             svcSystemEve.Start()
             svcSystemEve.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
         Catch ex As Exception
 
         End Try
         Try
-            Dim svcLog As New ServiceControllerEx(CStr("EventLog")) With {.StartupType = "automatic"}
+            Dim svcLog As New ServiceControllerEx("EventLog") With {.StartupType = "automatic"}
             svcLog.Start()
             svcLog.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
         Catch ex As Exception
@@ -91,28 +91,28 @@ Partial Public Class frmSystemRepair
         ' DoEvents runs while this handler still holds the UI thread, so the button is disabled to
         ' stop a second click from starting the repair again.
         Me.btnFixWindowsUpdate.Enabled = False
-        ObjfrmMain.LabelItem1.Text = CStr("Stopping services...")
+        ObjfrmMain.LabelItem1.Text = "Stopping services..."
         Application.DoEvents()
         ObjfrmMain.ProgressBarItem1.Value += 1
         Application.DoEvents()
         Try
             ' Stop throws if the service is already stopped. The catch ignores that, and the other
             ' two services are still stopped.
-            Dim service As ServiceController = New ServiceControllerEx(CStr("wuauserv"))
+            Dim service As ServiceController = New ServiceControllerEx("wuauserv")
             service.Stop()
             service.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(10))
         Catch ex As Exception
 
         End Try
         Try
-            Dim service As ServiceController = New ServiceControllerEx(CStr("cryptsvc"))
+            Dim service As ServiceController = New ServiceControllerEx("cryptsvc")
             service.Stop()
             service.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(10))
         Catch ex As Exception
 
         End Try
         Try
-            Dim service As ServiceController = New ServiceControllerEx(CStr("BITS"))
+            Dim service As ServiceController = New ServiceControllerEx("BITS")
             service.Stop()
             service.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(10))
         Catch ex As Exception
@@ -120,7 +120,7 @@ Partial Public Class frmSystemRepair
         End Try
         ' The services are stopped first because folders they hold open make Directory.Delete
         ' throw. That throw is swallowed, and the folder may be left partly deleted.
-        ObjfrmMain.LabelItem1.Text = CStr("Repairing default folders and files...")
+        ObjfrmMain.LabelItem1.Text = "Repairing default folders and files..."
         Application.DoEvents()
         ObjfrmMain.ProgressBarItem1.Value += 1
         Application.DoEvents()
@@ -139,7 +139,7 @@ Partial Public Class frmSystemRepair
 
         End Try
         Try
-            Dim TempPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData).ToString & "\Microsoft\Network\Downloader"
+            Dim TempPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Microsoft\Network\Downloader"
             ' A missing folder is created, so the folder exists after this step either way.
             If IO.Directory.Exists(TempPath) = False Then
                 IO.Directory.CreateDirectory(TempPath)
@@ -176,7 +176,7 @@ Partial Public Class frmSystemRepair
 
         End Try
 
-        ObjfrmMain.LabelItem1.Text = CStr("Resetting permissions...")
+        ObjfrmMain.LabelItem1.Text = "Resetting permissions..."
         Application.DoEvents()
         ObjfrmMain.ProgressBarItem1.Value += 1
         Application.DoEvents()
@@ -194,76 +194,76 @@ Partial Public Class frmSystemRepair
         End Try
 
         ' The read string is appended directly to the system folder with no separator added.
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(14989))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15006))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15029))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15052))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15077))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15104))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15129))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15156))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15179))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15200))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15223))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15246))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15273))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15298))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15325))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15348))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15371))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15394))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15419))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15442))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15469))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15496))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15517))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15542))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15567))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15588))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15613))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15640))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15665))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15684))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15705))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15726))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15745))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15772))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15797))
-        RunFileTool(Environment.SystemDirectory & EmbeddedStrings.ReadString(15818))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(14989))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15006))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15029))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15052))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15077))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15104))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15129))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15156))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15179))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15200))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15223))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15246))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15273))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15298))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15325))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15348))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15371))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15394))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15419))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15442))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15469))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15496))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15517))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15542))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15567))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15588))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15613))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15640))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15665))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15684))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15705))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15726))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15745))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15772))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15797))
+        RegisterFile(Environment.SystemDirectory & EmbeddedStrings.ReadString(15818))
         Try
             Shell(EmbeddedStrings.ReadString(15841), vbMinimizedFocus)
         Catch ex As Exception
 
         End Try
 
-        ObjfrmMain.LabelItem1.Text = CStr("Enable and start required services...")
+        ObjfrmMain.LabelItem1.Text = "Enable and start required services..."
         Application.DoEvents()
         ObjfrmMain.ProgressBarItem1.Value += 1
         Application.DoEvents()
         ' Services are restarted only after the cache and permission steps, in the order listed.
         Try
-            Dim svcCrypt As New ServiceControllerEx(CStr("cryptsvc")) With {.StartupType = "automatic"}
+            Dim svcCrypt As New ServiceControllerEx("cryptsvc") With {.StartupType = "automatic"}
             svcCrypt.Start()
             svcCrypt.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
         Catch ex As Exception
 
         End Try
         Try
-            Dim svcWuauserv As New ServiceControllerEx(CStr("wuauserv")) With {.StartupType = "automatic"}
+            Dim svcWuauserv As New ServiceControllerEx("wuauserv") With {.StartupType = "automatic"}
             svcWuauserv.Start()
             svcWuauserv.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
         Catch ex As Exception
 
         End Try
         Try
-            Dim svcPlugplay As New ServiceControllerEx(CStr("Plug and Play")) With {.StartupType = "automatic"}
+            Dim svcPlugplay As New ServiceControllerEx("Plug and Play") With {.StartupType = "automatic"}
             svcPlugplay.Start()
             svcPlugplay.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
         Catch ex As Exception
 
         End Try
         Try
-            Dim svcBits As New ServiceControllerEx(CStr("BITS")) With {.StartupType = "automatic"}
+            Dim svcBits As New ServiceControllerEx("BITS") With {.StartupType = "automatic"}
             svcBits.Start()
             svcBits.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(10))
         Catch ex As Exception
@@ -282,7 +282,7 @@ Partial Public Class frmSystemRepair
         ' Restores the progress bar, button and cursor changed at the start.
         ObjfrmMain.ProgressBarItem1.Visible = False
         Me.btnFixWindowsUpdate.Enabled = True
-        ObjfrmMain.LabelItem1.Text = CStr("Stop past updating load")
+        ObjfrmMain.LabelItem1.Text = "Stop past updating load"
         Me.Cursor = Cursors.Default
     End Sub
     #End Region

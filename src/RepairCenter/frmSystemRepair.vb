@@ -33,14 +33,14 @@ Partial Public Class frmSystemRepair
     ''' A failure to start the scan is ignored. The scan runs in its own process and is not waited
     ''' for.
     ''' </summary>
-    Private Sub OpenSupportSite(ByVal sender As Object, ByVal e As EventArgs) Handles btnScanSysFiles.Click
+    Private Sub ScanSystemFiles(ByVal sender As Object, ByVal e As EventArgs) Handles btnScanSysFiles.Click
         Try
             Process.Start("sfc.exe", "/scannow")
         Catch
 
         End Try
     End Sub
-    Private Sub RepairSystemFiles(ByVal Sender As Object, ByVal e As EventArgs) Handles btnRepairSysCom.Click
+    Private Sub RepairSystemComponents(ByVal Sender As Object, ByVal e As EventArgs) Handles btnRepairSysCom.Click
         Me.Cursor = Cursors.WaitCursor
         ObjfrmMain.ProgressBarItem1.Value = 0
         ObjfrmMain.ProgressBarItem1.Visible = True
@@ -62,9 +62,9 @@ Partial Public Class frmSystemRepair
                         If IsHiddenFile(SysFile) = True Then GoTo nextFile
                     End If
                     If chkFixMicrosoftSign.Checked Then
-                        If IsMicrosoftSigned(SysFile) = True Then RunFileTool(SysFile)
+                        If IsMicrosoftSigned(SysFile) = True Then RegisterFile(SysFile)
                     Else
-                        RunFileTool(SysFile)
+                        RegisterFile(SysFile)
                     End If
                 Catch : End Try
 nextFile:
@@ -160,10 +160,10 @@ nextFile:
         End Try
         System.Threading.Thread.Sleep(3000)
         Try
-            DeleteFilesInDirectory(Environment.SystemDirectory & "\wbem")
+            RegisterFilesInDirectory(Environment.SystemDirectory & "\wbem")
             If Detect_x86orx64.Detect_x86x64() = "64bit" Then
                 ' The parent of the system directory is the Windows folder.
-                DeleteFilesInDirectory(IO.Directory.GetParent(Environment.SystemDirectory.ToString).ToString & "\SysWOW64\wbem")   '如果系统是64位,则将windows\sysWOW64文件夹中wbem文件夹的文件也进行注册
+                RegisterFilesInDirectory(IO.Directory.GetParent(Environment.SystemDirectory).ToString & "\SysWOW64\wbem")   '如果系统是64位,则将windows\sysWOW64文件夹中wbem文件夹的文件也进行注册
             End If
         Catch ex As Exception
         End Try
@@ -173,19 +173,19 @@ nextFile:
     End Sub
 
     ''' <summary>
-    ''' Passes each top-level .exe in Path to RunFileTool. Subfolders are not searched.
+    ''' Passes each top-level .exe in Path to RegisterFile. Subfolders are not searched.
     ''' </summary>
-    Private Sub DeleteFilesInDirectory(ByVal Path As String)
+    Private Sub RegisterFilesInDirectory(ByVal Path As String)
         Dim sysfiles As String()
         sysfiles = System.IO.Directory.GetFiles(Path, "*.exe", IO.SearchOption.TopDirectoryOnly)
         For Each sysfile In sysfiles
             ObjfrmMain.LabelItem1.Text = "Fixing " & IO.Path.GetFileNameWithoutExtension(sysfile) & " control..."
             Application.DoEvents()
-            RunFileTool(sysfile)
+            RegisterFile(sysfile)
         Next
     End Sub
 
-    Private Sub ResetRegistrySettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FixBagMRUSize.Click
+    Private Sub ResetFolderViews(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FixBagMRUSize.Click
         Me.Cursor = Cursors.WaitCursor
         ' Each key is deleted in its own Try, so a missing key does not stop the rest from being
         ' deleted.
@@ -233,7 +233,7 @@ nextFile:
         ExplorerProcessKiller.KillExplorerProcesses()
     End Sub
 
-    Private Sub RunFileTool(ByVal FilePath As String)
+    Private Sub RegisterFile(ByVal FilePath As String)
         Try
             ' Waits up to one second per file, on the UI thread, before moving to the next file.
             Shell("regsvr32.exe /s """ & FilePath & """ /c /i", AppWinStyle.Hide, True, 1000)
@@ -357,8 +357,8 @@ nextFile:
         Try
             Registry.CurrentUser.CreateSubKey("Software\Microsoft\Internet Explorer\TabbedBrowsing").SetValue("Enabled", 1, RegistryValueKind.DWord)
         Catch : End Try
-        RunFileTool(Environment.SystemDirectory & "\actxprxy.dll")
-        RunFileTool(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Internet Explorer\ieproxy.dll")
+        RegisterFile(Environment.SystemDirectory & "\actxprxy.dll")
+        RegisterFile(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Internet Explorer\ieproxy.dll")
         Me.Cursor = Cursors.Default
         ObjfrmMain.LabelItem1.Text = "Fix IE Tabs Successfully."
     End Sub
