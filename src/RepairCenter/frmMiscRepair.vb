@@ -31,7 +31,7 @@ Public Class frmMiscRepair
         Application.DoEvents()
 
         ' 10 seconds, shared by the stop and start waits; a timeout throws and is swallowed.
-        Dim InNumOfMillis = TimeSpan.FromMilliseconds(10000)
+        Dim WaitTimeout = TimeSpan.FromMilliseconds(10000)
         Dim objServiceController As New ServiceControllerExtended.ServiceControllerEx("wmpnetworksvc")
         Try
             'attempt wmpnetwk
@@ -39,14 +39,14 @@ Public Class frmMiscRepair
             ' The service is stopped before the folder is deleted, since Directory.Delete throws
             ' if a file inside is still in use.
             objServiceController.Stop()
-            objServiceController.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, InNumOfMillis)
+            objServiceController.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, WaitTimeout)
         Catch ex As Exception
         End Try
 
         'Delete wmplib.xml File 
         ObjfrmMain.LabelItem1.Text = "กำลังลบไฟล์ WmpLibrary..."
         Application.DoEvents()
-        Dim ApplicationFolder As String = Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData).ToString & "\Microsoft\Media Player"
+        Dim ApplicationFolder As String = Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData) & "\Microsoft\Media Player"
         Try
             ' Deletes the whole Media Player folder recursively, not a single file. If this
             ' throws, the sleep and the re-creation are skipped too, and the error is shown.
@@ -65,7 +65,7 @@ Public Class frmMiscRepair
             Application.DoEvents()
             ' Started whether or not the stop and delete succeeded.
             objServiceController.Start()
-            objServiceController.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, InNumOfMillis)
+            objServiceController.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, WaitTimeout)
         Catch ex As Exception
         End Try
         ObjfrmMain.LabelItem1.Text = "จบกระบวน"
@@ -103,7 +103,7 @@ Public Class frmMiscRepair
         Threading.Thread.Sleep(1000)
 
         'Delete Template File (Normal.dot and Adddins.dot)
-        Dim strPath As String = Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData).ToString & "\Microsoft\Templates\"
+        Dim strPath As String = Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\Microsoft\Templates\"
         ' Each delete has its own Try so a failure on one still attempts the other; a missing file
         ' does not throw.
         Try
@@ -136,10 +136,10 @@ Public Class frmMiscRepair
         Try
             ' Writing under HKLM needs administrator rights; a failure is swallowed and the
             ' completion message still shows.
-            Dim oRegUndefined As RegistryKey = Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Hardware Profiles\Current\System\CurrentControlSet\Control\MediaResources\msacm")
+            Dim oRegMsacm As RegistryKey = Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Hardware Profiles\Current\System\CurrentControlSet\Control\MediaResources\msacm")
             ' Replaces any existing value with this whole comma-separated list.
-            oRegUndefined.SetValue("drivers", "msacm.imaadpcm,msacm.msadpcm,msacm.msg711,msacm.msgsm610")
-            oRegUndefined.Close()
+            oRegMsacm.SetValue("drivers", "msacm.imaadpcm,msacm.msadpcm,msacm.msg711,msacm.msgsm610")
+            oRegMsacm.Close()
         Catch ex As Exception
         End Try
 
