@@ -5,7 +5,7 @@ Imports W10MPCL
 Namespace RepairCenter
 Public Class frmWinApps
 
-    Private Sub frmMiscRepair_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmWinApps_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MultiLanguage()
         SetControlProperty()
     End Sub
@@ -47,7 +47,7 @@ Public Class frmWinApps
         ExcutePowershellScript.StartScript(Me, listScriptCmd, False)
     End Sub
 
-    Private Sub btxRegWinStore_Click(sender As Object, e As EventArgs) Handles btnxRegWinStore.Click
+    Private Sub btnxRegWinStore_Click(sender As Object, e As EventArgs) Handles btnxRegWinStore.Click
         Dim listScriptCmd As ArrayList = New ArrayList
 
         listScriptCmd.Add("get-AppXPackage -name Microsoft.WindowsStore | foreach {Add-AppxPackage -DisableDevelopmentMode -register ""$($_.InstallLocation)\AppxManifest.xml""}")
@@ -72,15 +72,15 @@ Public Class frmWinApps
         Try
             ' Each click overwrites the same file in the user temp folder; any exception from
             ' writing or launching ends the handler with its message.
-            Dim tempURL = KnownFolder.Folder_UserTemp & "\Windows8System-Check.exe"
-            IO.File.WriteAllBytes(tempURL, My.Resources.startmenu)
+            Dim tempFile = KnownFolder.Folder_UserTemp & "\Windows8System-Check.exe"
+            IO.File.WriteAllBytes(tempFile, My.Resources.startmenu)
             ' Spins until the written file is visible, pumping UI messages so the form keeps
             ' responding meanwhile.
-            While Not IO.File.Exists(tempURL)
+            While Not IO.File.Exists(tempFile)
                 System.Windows.Forms.Application.DoEvents()
             End While
             Dim sp As New Process
-            sp.StartInfo.FileName = tempURL
+            sp.StartInfo.FileName = tempFile
             sp.Start()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
