@@ -27,7 +27,7 @@ Module Module_IE
             End Try
         End Set
     End Property
-    Public Property IENotIsInstalled() As Boolean
+    Public Property IENotInstalled() As Boolean
         Get
             Try
 

@@ -9,11 +9,11 @@ Public Class frmIERepair
 
     Private Sub ShowIEState()
         txtIEVersion.Text = IEVersion
-        chkIEInstalled.Checked = Not IENotIsInstalled
+        chkIEInstalled.Checked = Not IENotInstalled
     End Sub
 
     Private Sub btnRepairIE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRepairIE.Click
-        IENotIsInstalled = False
+        IENotInstalled = False
         IEVersion = txtIEVersion.Text
         ShowIEState()
         MessageBox.Show("Internet Explorer has been repaired.", AppMeta.AppInfo.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
