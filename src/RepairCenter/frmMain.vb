@@ -143,7 +143,7 @@ Public Class frmMain
             For Each baseItem As DevComponents.DotNetBar.ButtonItem In Me.ItemPanel1.Items
                 ' Compared by reference, so only the clicked item stays checked and all others are
                 ' cleared.
-                If baseItem Is CType(sender, DevComponents.DotNetBar.ButtonItem) Then
+                If baseItem Is sender Then
                     baseItem.Checked = True
                 Else
                     baseItem.Checked = False
