@@ -13,15 +13,15 @@ namespace IconCacheTools
             int index = 0;
             while (index < processes.Length)
             {
-                System.Diagnostics.Process process = processes[index];
+                Process process = processes[index];
                 // A failure on one process is dropped so the loop still reaches the rest.
                 try
                 {
                     process.Kill();
                 }
-                catch (System.Exception exception1)
+                catch (System.Exception exception)
                 {
-                    ProjectData.SetProjectError(exception1);
+                    ProjectData.SetProjectError(exception);
                     ProjectData.ClearProjectError();
                 }
                 index++;

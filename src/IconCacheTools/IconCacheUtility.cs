@@ -40,9 +40,9 @@ namespace IconCacheTools
                 using (RegistryKey key = Registry.ClassesRoot.CreateSubKey(@"icofile\DefaultIcon")) key.SetValue("", "%1");
                 using (RegistryKey key = Registry.ClassesRoot.CreateSubKey(@"icofile\Shell")) key.SetValue("", "open");
             }
-            catch (Exception exception1)
+            catch (Exception exception)
             {
-                ProjectData.SetProjectError(exception1);
+                ProjectData.SetProjectError(exception);
                 throw;
             }
         }
@@ -55,10 +55,9 @@ namespace IconCacheTools
                 // reach the message box.
                 File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)+ @"\IconCache.db");
             }
-            catch (Exception exception1)
+            catch (Exception exception)
             {
-                ProjectData.SetProjectError(exception1);
-                Exception exception = exception1;
+                ProjectData.SetProjectError(exception);
                 MessageBox.Show(exception.Message);
                 ProjectData.ClearProjectError();
             }
